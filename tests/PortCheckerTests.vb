@@ -1,9 +1,3 @@
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Windows.Forms
-Imports Microsoft.VisualBasic.ApplicationServices
-Imports Xunit
-
 ' One class, so xunit runs these one at a time: they share the module logging and My.Forms.
 Public Class PortCheckerTests
 
