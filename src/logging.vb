@@ -21,7 +21,7 @@ Module logging
 
     Public Sub addtolog(ByVal txttoadd As String)
         ' Date.Now gives local time, matching the time zone named in the log header.
-        SoftwareLog = SoftwareLog & Environment.NewLine & Date.Now & ": " & txttoadd.ToString
+        SoftwareLog = SoftwareLog & Environment.NewLine & Date.Now & ": " & txttoadd
     End Sub
 
     Public Sub addToResolutionSummary(ByVal txttoadd As String)

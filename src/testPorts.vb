@@ -134,7 +134,7 @@ Public Class testPorts
                 For Each IPa In IPs
                     ' One description/address pair per DNS server, so a description repeats for
                     ' each of its servers.
-                    logging.serverDNS.Add(nic.Description.ToString)
+                    logging.serverDNS.Add(nic.Description)
                     logging.serverDNS.Add(IPa.ToString)
 
                 Next
