@@ -1,12 +1,10 @@
 Public Class serverInformation
     Public Shared Function getConnectionInfo()
-        Dim servers() As String = Nothing
         ' Flat pairs: even index is the host, the next odd index its port.
-        servers = New String() _
+        Return New String() _
         {"omr.ondemand.example", "8561", _
         "mid.ondemand.example", "80", _
         "mid.ondemand.example", "443", _
         "ws01.ondemand.example", "8591"}
-        Return servers
     End Function
 End Class
