@@ -58,7 +58,7 @@ Public Class testPorts
             testPort(testAddress, port)
 
             ' Report that progress has been made to the worker:
-            runTests.ReportProgress(((i / connectionsList.Length) * 100))
+            runTests.ReportProgress((i / connectionsList.Length) * 100)
 
         Loop While i < connectionsList.Length
 
@@ -80,7 +80,7 @@ Public Class testPorts
     'This routine tests a single port for connectivity in a simple fashion.
     Function testPort(ByVal serverAddress As String, ByVal port As Integer) As Boolean
         Dim canConnect As Boolean = False
-        logging.addtolog(("Starting test of port " & port.ToString & " on " + serverAddress + "."))
+        logging.addtolog("Starting test of port " & port.ToString & " on " + serverAddress + ".")
         Dim connection As TcpClient
         Try
             connection = New TcpClient(serverAddress, port)
